@@ -12,6 +12,30 @@ Imports System.Xml.Serialization
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetTransactionDetailsCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    ''' <summary>
+    ''' Rethrows error or cancellation, then casts slot 0, as in GetOpenAuthsCompletedEventArgs.
+    ''' </summary>
+    Public ReadOnly Property Result() As System.Xml.XmlNode
+        Get
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),System.Xml.XmlNode)
+        End Get
+    End Property
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
 Partial Public Class GetOpenAuthsCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
     
@@ -238,3 +262,33 @@ Partial Public Class GetDailySummaryCompletedEventArgs
         End Get
     End Property
 End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetTransactionDetailsCompletedEventHandler(ByVal sender As Object, ByVal e As GetTransactionDetailsCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetOpenAuthsCompletedEventHandler(ByVal sender As Object, ByVal e As GetOpenAuthsCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetOpenBatchCompletedEventHandler(ByVal sender As Object, ByVal e As GetOpenBatchCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetFTGminiStatementCompletedEventHandler(ByVal sender As Object, ByVal e As GetFTGminiStatementCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetBatchHistoryCompletedEventHandler(ByVal sender As Object, ByVal e As GetBatchHistoryCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetBatchHistory2CompletedEventHandler(ByVal sender As Object, ByVal e As GetBatchHistory2CompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetBatchSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As GetBatchSummaryCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetClosedBatchTransactionsCompletedEventHandler(ByVal sender As Object, ByVal e As GetClosedBatchTransactionsCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub SearchTransactionsCompletedEventHandler(ByVal sender As Object, ByVal e As SearchTransactionsCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub GetDailySummaryCompletedEventHandler(ByVal sender As Object, ByVal e As GetDailySummaryCompletedEventArgs)
