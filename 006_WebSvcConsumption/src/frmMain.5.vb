@@ -55,8 +55,10 @@ Partial Public Class frmMain
 
                             Data = txt_Trans_PostHTTP_PostData.Text
                             ' This method returns a plain string, so oRetNode stays Nothing and
-                            ' the reply is never displayed.
+                            ' the reply is shown as text in the XML Text view.
                             RetData = WSTransact.PostHTTP(Data)
+                            txtXMLResults.Text = RetData
+                            tabResultsView.SelectedIndex = 1
 
                         Case "tabTransact_PostXML"
                             ' postxml
@@ -203,7 +205,7 @@ Partial Public Class frmMain
 
                             UserID = txt_Report_GetDailySummary_UserID.Text
                             Pass = txt_Report_GetDailySummary_Pwd.Text
-                            MetaBank = txt_Report_GetDailySummary_MetaBankID.Text
+                            MetaBank = txt_Report_GetDailySummary_SyvoRoID.Text
                             Bank = txt_Report_GetDailySummary_BankID.Text
                             Client = txt_Report_GetDailySummary_ClientID.Text
                             SiteID = txt_Report_GetDailySummary_SiteID.Text
@@ -306,14 +308,14 @@ Partial Public Class frmMain
                                         idxFortFileType.ToString(), SigData)
 
                         Case "tabImages_UploadReceipt"
-                            ' UploadSignature
+                            ' UploadReceipt
                             Dim UserID, Pwd, ReceiptData, idxFortFileType As String
                             Dim SiteID, GatewayID As Integer
 
-                            UserID = txt_Images_ULSig_UserID.Text
-                            Pwd = txt_Images_ULSig_Pwd.Text
-                            SiteID = txt_Images_ULSig_SiteID.Text
-                            GatewayID = txt_Images_ULSig_GatewayID.Text
+                            UserID = txt_Images_ULRec_UserID.Text
+                            Pwd = txt_Images_ULRec_Pass.Text
+                            SiteID = txt_Images_ULRec_SiteID.Text
+                            GatewayID = txt_Images_ULRec_GatewayID.Text
 
                             '    Desc                 Type
                             'HTML file format         H
@@ -343,9 +345,9 @@ Partial Public Class frmMain
                                 idxFortFileType = "G"
                             End If
 
-                            ReceiptData = txt_Images_ULSig_SigData.Text
+                            ReceiptData = txt_Images_ULRec_ReceiptData.Text
 
-                            oRetNode = WSImages.UploadSignature(UserID, Pwd, SiteID, GatewayID, _
+                            oRetNode = WSImages.UploadReceipt(UserID, Pwd, SiteID, GatewayID, _
                                         idxFortFileType.ToString(), ReceiptData)
 
                         Case Else
