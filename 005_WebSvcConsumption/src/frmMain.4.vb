@@ -67,6 +67,9 @@ Partial Public Class frmMain
                         Case "tabTransact_PostHTTP"
                             sPostData = txt_Trans_PostHTTP_PostData.Text
                             strPostResults = ws.PostHTTP(sPostData)
+                            ' The answer is text, not a node, so it is shown in the XML Text view.
+                            txtXMLResults.Text = strPostResults
+                            tabResultsView.SelectedIndex = 1
                         Case "tabTransact_PostXML"
                             sClientID = CShort(txt_Trans_PostXML_ClientID.Text)
                             sSiteID = CShort(txt_Trans_PostXML_SiteID.Text)
@@ -76,6 +79,8 @@ Partial Public Class frmMain
                             sProduct = txt_Trans_PostXML_Product.Text
                             sKey = txt_Trans_PostXML_Key.Text
                             sXMLData = txt_Trans_PostXML_XMLData.Text
+
+                            xmlns = ws.PostXML(sClientID, sSiteID, sPriceID, sClientPassword, sVer, sProduct, sKey, sXMLData)
                     End Select
                 Case "tabReport"
                     Select Case tab_Report.SelectedTab.Name

@@ -29,6 +29,9 @@ Partial Public Class frmMain
     ''' </summary>
     <STAThread()> _
     Public Shared Sub Main()
+        ' The program's certificate policy decides which server certificates the web service
+        ' calls accept.
+        System.Net.ServicePointManager.CertificatePolicy = New CertificateIssues()
         ' Run starts the message loop and blocks until this form closes. Closing the main form
         ' therefore ends the application.
         System.Windows.Forms.Application.Run(New frmMain())
