@@ -10,7 +10,7 @@ Public Class TransactTests
     <Fact>
     Public Sub Start_ShowsTheNoticeThenTheWindowWithTheBoxesFromAppConfig()
         Dim noticesBeforeWindow As Integer
-        Dim closeBatch, postXml As String()
+        Dim closeBatch As String() = Nothing, postXml As String() = Nothing
         Dim messages As List(Of String) = Window.RunMain(
             Sub(f, seen)
                 noticesBeforeWindow = seen.Count

@@ -52,6 +52,20 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub WrongPassword_ShowsTheGatewaysError()
+        Using w As New Window()
+            Dim f = w.Form
+            f.txt_Report_GetOpenBatch_UserID.Text = Window.Account
+            f.txt_Report_GetOpenBatch_Pwd.Text = "wrong"
+            f.txt_Report_GetOpenBatch_SiteID.Text = "532"
+            w.Execute(f.tabReport, f.tabReport_GetOpenBatch)
+
+            Assert.Equal({"Error", "1", "Invalid user name or password"}, {f.txt_Response_Response.Text, f.txt_Response_Code.Text, f.txt_Response_Desc.Text})
+            Assert.Equal(2, f.tabResultsView.SelectedIndex)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NoGateway_SaysErrorRetrievingData()
         Using w As New Window()
             gateway.Stop()

@@ -9,7 +9,7 @@ Public Class TransactTests
     <Fact>
     Public Sub Start_ShowsTheNoticeThenTheWindowWithTheBoxesFromAppConfig()
         Dim noticesBeforeWindow As Integer
-        Dim postXml, closeBatch, batchHistory, startDates As String()
+        Dim postXml As String() = Nothing, closeBatch As String() = Nothing, batchHistory As String() = Nothing, startDates As String() = Nothing
         Dim messages As List(Of String) = Window.RunMain(
             Sub(f, seen)
                 noticesBeforeWindow = seen.Count
