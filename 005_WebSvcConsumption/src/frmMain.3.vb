@@ -261,7 +261,7 @@ Partial Public Class frmMain
         Me.lblTransact_TabDescription.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.lblTransact_TabDescription.Location = New System.Drawing.Point(8, 8)
         Me.lblTransact_TabDescription.Name = "lblTransact_TabDescription"
-        Me.lblTransact_TabDescription.Size = New System.Drawing.Size(808, 32)
+        Me.lblTransact_TabDescription.Size = New System.Drawing.Size(808, 40)
         Me.lblTransact_TabDescription.TabIndex = 7
         Me.lblTransact_TabDescription.Text = "CloseBatch"
         Me.lblTransact_TabDescription.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -594,7 +594,7 @@ Partial Public Class frmMain
         Me.lblReport_TabDescription.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.lblReport_TabDescription.Location = New System.Drawing.Point(8, 8)
         Me.lblReport_TabDescription.Name = "lblReport_TabDescription"
-        Me.lblReport_TabDescription.Size = New System.Drawing.Size(808, 32)
+        Me.lblReport_TabDescription.Size = New System.Drawing.Size(808, 40)
         Me.lblReport_TabDescription.TabIndex = 9
         Me.lblReport_TabDescription.Text = "Get Batch History"
         Me.lblReport_TabDescription.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1542,7 +1542,7 @@ Partial Public Class frmMain
         Me.lblImages_TabDescription.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.lblImages_TabDescription.Location = New System.Drawing.Point(8, 8)
         Me.lblImages_TabDescription.Name = "lblImages_TabDescription"
-        Me.lblImages_TabDescription.Size = New System.Drawing.Size(808, 32)
+        Me.lblImages_TabDescription.Size = New System.Drawing.Size(808, 40)
         Me.lblImages_TabDescription.TabIndex = 8
         Me.lblImages_TabDescription.Text = "DownloadImage"
         Me.lblImages_TabDescription.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
