@@ -154,7 +154,7 @@ Partial Public Class frmMain
         Me.tabReport_GetDailySummary = New System.Windows.Forms.TabPage
         Me.GroupBox26 = New System.Windows.Forms.GroupBox
         Me.Label72 = New System.Windows.Forms.Label
-        Me.txt_Report_GetDailySummary_SyvoRoID = New System.Windows.Forms.TextBox
+        Me.txt_Report_GetDailySummary_MetaBankID = New System.Windows.Forms.TextBox
         Me.Label73 = New System.Windows.Forms.Label
         Me.Label74 = New System.Windows.Forms.Label
         Me.txt_Report_GetDailySummary_EndDate = New System.Windows.Forms.TextBox
@@ -1615,7 +1615,7 @@ Partial Public Class frmMain
         Me.GroupBox26.Controls.Add(Me.txt_Report_GetDailySummary_ClientID)
         Me.GroupBox26.Controls.Add(Me.txt_Report_GetDailySummary_BankID)
         Me.GroupBox26.Controls.Add(Me.Label72)
-        Me.GroupBox26.Controls.Add(Me.txt_Report_GetDailySummary_SyvoRoID)
+        Me.GroupBox26.Controls.Add(Me.txt_Report_GetDailySummary_MetaBankID)
         Me.GroupBox26.Controls.Add(Me.Label73)
         Me.GroupBox26.Controls.Add(Me.Label74)
         Me.GroupBox26.Controls.Add(Me.txt_Report_GetDailySummary_EndDate)
@@ -1638,12 +1638,12 @@ Partial Public Class frmMain
         Me.Label72.TabIndex = 18
         Me.Label72.Text = "Client ID:"
         '
-        'txt_Report_GetDailySummary_SyvoRoID
+        'txt_Report_GetDailySummary_MetaBankID
         '
-        Me.txt_Report_GetDailySummary_SyvoRoID.Location = New System.Drawing.Point(106, 16)
-        Me.txt_Report_GetDailySummary_SyvoRoID.Name = "txt_Report_GetDailySummary_SyvoRoID"
-        Me.txt_Report_GetDailySummary_SyvoRoID.Size = New System.Drawing.Size(104, 20)
-        Me.txt_Report_GetDailySummary_SyvoRoID.TabIndex = 13
+        Me.txt_Report_GetDailySummary_MetaBankID.Location = New System.Drawing.Point(106, 16)
+        Me.txt_Report_GetDailySummary_MetaBankID.Name = "txt_Report_GetDailySummary_MetaBankID"
+        Me.txt_Report_GetDailySummary_MetaBankID.Size = New System.Drawing.Size(104, 20)
+        Me.txt_Report_GetDailySummary_MetaBankID.TabIndex = 13
         '
         'Label73
         '

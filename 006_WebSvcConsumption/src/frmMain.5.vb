@@ -205,7 +205,7 @@ Partial Public Class frmMain
 
                             UserID = txt_Report_GetDailySummary_UserID.Text
                             Pass = txt_Report_GetDailySummary_Pwd.Text
-                            MetaBank = txt_Report_GetDailySummary_SyvoRoID.Text
+                            MetaBank = txt_Report_GetDailySummary_MetaBankID.Text
                             Bank = txt_Report_GetDailySummary_BankID.Text
                             Client = txt_Report_GetDailySummary_ClientID.Text
                             SiteID = txt_Report_GetDailySummary_SiteID.Text

@@ -176,7 +176,11 @@ Partial Public Class frmMain
     Friend WithEvents Label66 As System.Windows.Forms.Label
     Friend WithEvents GroupBox26 As System.Windows.Forms.GroupBox
     Friend WithEvents Label72 As System.Windows.Forms.Label
-    Friend WithEvents txt_Report_GetDailySummary_SyvoRoID As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' The daily summary tab has extra text boxes, for the MetaBankID, ClientID and BankID, that
+    ''' the two batch report tabs do not have.
+    ''' </summary>
+    Friend WithEvents txt_Report_GetDailySummary_MetaBankID As System.Windows.Forms.TextBox
     Friend WithEvents Label73 As System.Windows.Forms.Label
     Friend WithEvents Label74 As System.Windows.Forms.Label
     Friend WithEvents txt_Report_GetDailySummary_EndDate As System.Windows.Forms.TextBox

@@ -151,7 +151,7 @@ Public Class ReportsTests
             w.Post(619, "SALE", "1.00")
             w.Post(619, "SALE", "2.00")
             Window.SignIn(f.txt_Report_GetDailySummary_UserID, f.txt_Report_GetDailySummary_Pwd)
-            f.txt_Report_GetDailySummary_SyvoRoID.Text = "1"
+            f.txt_Report_GetDailySummary_MetaBankID.Text = "1"
             f.txt_Report_GetDailySummary_BankID.Text = "2"
             f.txt_Report_GetDailySummary_ClientID.Text = Window.Account
             f.txt_Report_GetDailySummary_SiteID.Text = "619"
