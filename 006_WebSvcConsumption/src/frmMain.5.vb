@@ -283,13 +283,13 @@ Partial Public Class frmMain
                             ReceiptData = txt_Images_ULChk_ReceiptData.Text
 
                             oRetNode = WSImages.UploadCheck(UserID, Pass, SiteID, GatewayID, _
-                                        FileType.ToString(), ReceiptData)
+                                        FileType, ReceiptData)
 
                         Case "tabImages_UploadSignature"
 
                             ' upload signature
                             Dim UserID, Pwd, SigData As String
-                            Dim SiteID, GatewayID, idxFortFileType As Integer
+                            Dim SiteID, GatewayID, FileType As Integer
 
                             UserID = txt_Images_ULSig_UserID.Text
                             Pwd = txt_Images_ULSig_Pwd.Text
@@ -297,19 +297,19 @@ Partial Public Class frmMain
                             GatewayID = txt_Images_ULSig_GatewayID.Text
                             ' The numeric code is sent as its string form, e.g. 2 becomes "2".
                             If rdo_Images_ULSig_FileType.Checked Then
-                                idxFortFileType = 1    'JPEG file type (default)
+                                FileType = 1    'JPEG file type (default)
                             ElseIf rdo_Images_ULSig_FileType1.Checked Then
-                                idxFortFileType = 2    'TIF file type
+                                FileType = 2    'TIF file type
                             Else
-                                idxFortFileType = 3    'GIF file type
+                                FileType = 3    'GIF file type
                             End If
                             SigData = txt_Images_ULSig_SigData.Text
                             oRetNode = WSImages.UploadSignature(UserID, Pwd, SiteID, GatewayID, _
-                                        idxFortFileType.ToString(), SigData)
+                                        FileType.ToString(), SigData)
 
                         Case "tabImages_UploadReceipt"
                             ' UploadReceipt
-                            Dim UserID, Pwd, ReceiptData, idxFortFileType As String
+                            Dim UserID, Pwd, ReceiptData, FileType As String
                             Dim SiteID, GatewayID As Integer
 
                             UserID = txt_Images_ULRec_UserID.Text
@@ -324,31 +324,31 @@ Partial Public Class frmMain
                             'JPEG file format         P
                             'PDF file format          J
                             'Binary file               
-                            'ACSII receipt                               A
+                            'ASCII receipt                               A
                             'GIF file format          G
 
                             If rdo_Images_ULRec_FileFormat.Checked Then
-                                idxFortFileType = "H"
+                                FileType = "H"
                             ElseIf rdo_Images_ULRec_FileFormat1.Checked Then
-                                idxFortFileType = "T"
+                                FileType = "T"
                             ElseIf rdo_Images_ULRec_FileFormat2.Checked Then
-                                idxFortFileType = "X"
+                                FileType = "X"
                             ElseIf rdo_Images_ULRec_FileFormat3.Checked Then
-                                idxFortFileType = "J"
+                                FileType = "J"
                             ElseIf rdo_Images_ULRec_FileFormat4.Checked Then
-                                idxFortFileType = "P"
+                                FileType = "P"
                             ElseIf rdo_Images_ULRec_FileFormat5.Checked Then
-                                idxFortFileType = "B"
+                                FileType = "B"
                             ElseIf rdo_Images_ULRec_FileFormat6.Checked Then
-                                idxFortFileType = "A"
+                                FileType = "A"
                             Else
-                                idxFortFileType = "G"
+                                FileType = "G"
                             End If
 
                             ReceiptData = txt_Images_ULRec_ReceiptData.Text
 
                             oRetNode = WSImages.UploadReceipt(UserID, Pwd, SiteID, GatewayID, _
-                                        idxFortFileType.ToString(), ReceiptData)
+                                        FileType, ReceiptData)
 
                         Case Else
 
