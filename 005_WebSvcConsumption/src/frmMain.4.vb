@@ -44,7 +44,6 @@ Partial Public Class frmMain
             Dim sMaxRecCnt As Int16
             Dim bReportRecordCountOnly As Boolean
 
-            Dim TransImages As String
             Dim GatewayID As Int16
             Dim DefaultFileName As String
 
@@ -135,13 +134,12 @@ Partial Public Class frmMain
                 Case "tabImages"
                     Select Case tab_Image.SelectedTab.Name
                         Case "tabImages_DownloadImage"
-                            ' TransImages carries the user ID text for this call.
-                            TransImages = txt_Images_DLImage_UserID.Text
+                            sUserID = txt_Images_DLImage_UserID.Text
                             sPasswd = txt_Images_DLImage_Pwd.Text
                             DefaultFileName = txt_Images_DLImage_DefFileName.Text
                             GatewayID = CShort(txt_Images_DLImage_GatewayID.Text)
 
-                            xmlns = wsImages.DownloadImage(TransImages, sPasswd, GatewayID, DefaultFileName)
+                            xmlns = wsImages.DownloadImage(sUserID, sPasswd, GatewayID, DefaultFileName)
                         Case "tabImages_DownloadSignature"
                             sUserID = txt_Images_DLSig_UserID.Text
                             sPasswd = txt_Images_DLSig_Pwd.Text

@@ -1,5 +1,4 @@
 Imports System
-Imports WebSvcConsumption.net.authorize.gateway
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
