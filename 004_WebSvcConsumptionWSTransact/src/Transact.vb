@@ -24,7 +24,7 @@ Public Class Transact
         ' is taken as the address as it stands.
         Dim urlSetting As String = System.Configuration.ConfigurationSettings.AppSettings("Exerciser.WSTransact.Transact")
         If (Not (urlSetting) Is Nothing) Then
-            Me.Url = String.Concat(urlSetting, "")
+            Me.Url = urlSetting
         Else
             Me.Url = "http://testtrans.pg.secureexchange.net/wswebservices/transact.asmx"
         End If

@@ -12,9 +12,6 @@ Public Class CertificateIssues
 	Public Shared DefaultValidate As Boolean = False
 
 	Public Function CheckValidationResult(ByVal srvPoint As System.Net.ServicePoint, ByVal cert As System.Security.Cryptography.X509Certificates.X509Certificate, ByVal request As System.Net.WebRequest, ByVal problem As Integer) As Boolean Implements System.Net.ICertificatePolicy.CheckValidationResult
-		Dim result As Boolean = False
-		result = (problem = 0) OrElse CertificateIssues.DefaultValidate
-
-		Return result
+		Return (problem = 0) OrElse CertificateIssues.DefaultValidate
 	End Function
 End Class

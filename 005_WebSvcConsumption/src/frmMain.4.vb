@@ -168,13 +168,13 @@ Partial Public Class frmMain
 
             ' ReadXml infers tables from the reply: the reply element becomes a "reply" table, and
             ' repeated child elements become further tables.
-            Dim objStringReader As StringReader = New StringReader(xmlns.OuterXml.ToString)
+            Dim objStringReader As StringReader = New StringReader(xmlns.OuterXml)
             Dim ds As DataSet = New DataSet
             ds.ReadXml(objStringReader)
 
             ' GetXml serializes the DataSet again, so this text shows the inferred tables rather
             ' than the exact bytes received.
-            txtXMLResults.Text = ds.GetXml.ToString
+            txtXMLResults.Text = ds.GetXml
             ' Requires a "reply" table with at least one row and all four columns. If any is
             ' missing, the exception lands in the general Catch with xmlns set, so the reply's own
             ' text is shown as the error.
@@ -216,8 +216,7 @@ Partial Public Class frmMain
             ElseIf xmlns.InnerText = String.Empty Then
                 MsgBox("Error: Cannot execute call." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
             Else         'if xml.innertext <> string.empty then
-                Dim sExMsg As String = "Error: " & xmlns.InnerText.ToString
-                MsgBox(sExMsg, MsgBoxStyle.Critical, "Error")
+                MsgBox("Error: " & xmlns.InnerText, MsgBoxStyle.Critical, "Error")
             End If
             Exit Function
         Finally

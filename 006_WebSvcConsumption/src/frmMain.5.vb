@@ -370,7 +370,7 @@ Partial Public Class frmMain
             End If
 
             'create a text reader to read the nodes outer xml.  
-            Dim ReplyNodeReader As New System.IO.StringReader(oRetNode.OuterXml.ToString())
+            Dim ReplyNodeReader As New System.IO.StringReader(oRetNode.OuterXml)
 
             ' create a dataset and load the XML that was returned
             Dim dsFillData As New DataSet()
@@ -379,7 +379,7 @@ Partial Public Class frmMain
             dsFillData.ReadXml(ReplyNodeReader)
 
             ' Put the entire returned XML into a results textbox 
-            txtXMLResults.Text = dsFillData.GetXml.ToString
+            txtXMLResults.Text = dsFillData.GetXml
 
             ' Assumes a "reply" table with at least one row and these four columns. If the table,
             ' row or a column is missing, the exception lands in the general Catch, which shows
@@ -418,7 +418,7 @@ Partial Public Class frmMain
             If IsNothing(oRetNode) Then
                 MsgBox("Error: Retrieving Data: " + vbCrLf + ex.Message, MsgBoxStyle.Critical, "Error")
             ElseIf oRetNode.InnerText <> String.Empty Then
-                MsgBox("Error: " & oRetNode.InnerText.ToString, MsgBoxStyle.Critical, "Error")
+                MsgBox("Error: " & oRetNode.InnerText, MsgBoxStyle.Critical, "Error")
             Else
                 MsgBox("Error: Cannot execute call." + vbCrLf + ex.Message, MsgBoxStyle.Critical, "Error")
             End If
