@@ -68,7 +68,7 @@ Partial Public Class frmMain
                             strPostResults = ws.PostHTTP(sPostData)
                             ' The answer is text, not a node, so it is shown in the XML Text view.
                             txtXMLResults.Text = strPostResults
-                            tabResultsView.SelectedIndex = 1
+                            tabResultsView.SelectedTab = tabView_XMLText
                         Case "tabTransact_PostXML"
                             sClientID = CShort(txt_Trans_PostXML_ClientID.Text)
                             sSiteID = CShort(txt_Trans_PostXML_SiteID.Text)
@@ -190,14 +190,14 @@ Partial Public Class frmMain
             ' Count is 2 and index 1 is displayed.
             If ds.Tables.Count > 1 Then
                 dgShowResults.DataMember = ds.Tables(ds.Tables.Count - 1).TableName
-                tabResultsView.SelectedIndex = 0
+                tabResultsView.SelectedTab = tabView_DataGrid
                 With lblRowsCount
                     .Text = "Rows: " & ds.Tables(ds.Tables.Count - 1).Rows.Count
                     .Visible = True
                 End With
             Else
-                ' A reply with no result table switches the results view to its third tab.
-                tabResultsView.SelectedIndex = 2
+                ' A reply with no result table switches the results view to Response.
+                tabResultsView.SelectedTab = tabView_Response
             End If
 
             ds = Nothing

@@ -50,7 +50,7 @@ Public Class TransactTests
             f.txt_Trans_PostHTTP_PostData.Text = "clientid=" & Window.Account & "&password=" & Window.Password & "&siteid=502&transtype=AUTH&amount=5.02"
             w.Execute(f.tabTransact, f.tabTransact_PostHTTP)
 
-            Assert.Equal(1, f.tabResultsView.SelectedIndex)
+            Assert.Same(f.tabView_XMLText, f.tabResultsView.SelectedTab)
             Dim reply As XElement = XElement.Parse(f.txtXMLResults.Text)
             Assert.Equal({"Success", "502", "AUTH"}, {reply.<response>.Value, reply.<transaction>.<siteid>.Value, reply.<transaction>.<transtype>.Value})
         End Using

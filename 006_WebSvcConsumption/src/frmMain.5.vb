@@ -58,7 +58,7 @@ Partial Public Class frmMain
                             ' the reply is shown as text in the XML Text view.
                             RetData = WSTransact.PostHTTP(Data)
                             txtXMLResults.Text = RetData
-                            tabResultsView.SelectedIndex = 1
+                            tabResultsView.SelectedTab = tabView_XMLText
 
                         Case "tabTransact_PostXML"
                             ' postxml
@@ -396,15 +396,15 @@ Partial Public Class frmMain
             ' to the grid and counted.
             If dsFillData.Tables.Count > 1 Then
                 dgShowResults.DataMember = dsFillData.Tables(dsFillData.Tables.Count - 1).TableName
-                tabResultsView.SelectedIndex = 0
+                tabResultsView.SelectedTab = tabView_DataGrid
                 With lblRowsCount
                     .Text = "Rows: " & dsFillData.Tables(dsFillData.Tables.Count - 1).Rows.Count
                     .Visible = True
                 End With
             Else
                 ' With only the reply table there are no rows to list, so the results view
-                ' switches to index 2 instead of the grid.
-                tabResultsView.SelectedIndex = 2
+                ' switches to Response instead of the grid.
+                tabResultsView.SelectedTab = tabView_Response
             End If
 
             dsFillData = Nothing

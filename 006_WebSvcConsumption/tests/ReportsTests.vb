@@ -89,7 +89,7 @@ Public Class ReportsTests
 
             Assert.Empty(w.Messages)
             Assert.Equal("2 transactions found", f.txt_Response_Desc.Text)
-            Assert.Equal(2, f.tabResultsView.SelectedIndex)
+            Assert.Same(f.tabView_Response, f.tabResultsView.SelectedTab)
             Assert.False(f.lblRowsCount.Visible)
         End Using
     End Sub

@@ -52,7 +52,7 @@ Public Class TransactTests
             w.Form.txt_Trans_PostHTTP_PostData.Text = "clientid=" & Window.Account & "&password=" & Window.Password & "&siteid=602&transtype=SALE&amount=3.10"
             w.Execute(w.Form.tabTransact, w.Form.tabTransact_PostHTTP)
 
-            Assert.Equal(1, w.Form.tabResultsView.SelectedIndex)
+            Assert.Same(w.Form.tabView_XMLText, w.Form.tabResultsView.SelectedTab)
             Dim reply As XElement = XElement.Parse(w.Form.txtXMLResults.Text)
             Assert.Equal({"Success", "602", "3.10"}, {reply.<response>.Value, reply.<transaction>.<siteid>.Value, reply.<transaction>.<amount>.Value})
         End Using
