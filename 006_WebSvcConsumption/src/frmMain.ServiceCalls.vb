@@ -1,4 +1,4 @@
-#Region "Imports Statments"
+#Region "Imports Statements"
 Imports System.IO
 Imports System.Xml
 #End Region
@@ -7,7 +7,7 @@ Imports System.Xml
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region "Transact Service"
+#Region "Web Service Calls"
 	''' <summary>
 	''' Runs the one web method picked by the selected main tab and sub-tab, then shows the reply.
 	''' Only a reply that comes back as an XmlNode is displayed. Input and call failures are
