@@ -10,7 +10,7 @@ Partial Public Class frmMain
     ''' loads the returned XmlNode into a DataSet for display.
     ''' </summary>
     Private Function CallWebService() As Boolean
-        Dim xmlns As XmlNode
+        Dim oRetNode As XmlNode
 
         ' Clears first so a failed or empty call never leaves the previous call's output on
         ' screen.
@@ -62,7 +62,7 @@ Partial Public Class frmMain
                             ' instead. "12.5" rounds to 12 and "13.5" to 14.
                             sSiteID = CShort(txt_Trans_CloseBatch_SiteID.Text)
 
-                            xmlns = ws.CloseBatch(sUserID, sPasswd, sSiteID, sBatchNum)
+                            oRetNode = ws.CloseBatch(sUserID, sPasswd, sSiteID, sBatchNum)
                         Case "tabTransact_PostHTTP"
                             sPostData = txt_Trans_PostHTTP_PostData.Text
                             strPostResults = ws.PostHTTP(sPostData)
@@ -79,7 +79,7 @@ Partial Public Class frmMain
                             sKey = txt_Trans_PostXML_Key.Text
                             sXMLData = txt_Trans_PostXML_XMLData.Text
 
-                            xmlns = ws.PostXML(sClientID, sSiteID, sPriceID, sClientPassword, sVer, sProduct, sKey, sXMLData)
+                            oRetNode = ws.PostXML(sClientID, sSiteID, sPriceID, sClientPassword, sVer, sProduct, sKey, sXMLData)
                     End Select
                 Case "tabReport"
                     Select Case tab_Report.SelectedTab.Name
@@ -91,14 +91,14 @@ Partial Public Class frmMain
                             sStartDate = txt_Report_GetBatchHistory_StartDate.Text
                             sEndDate = txt_Report_GetBatchHistory_EndDate.Text
 
-                            xmlns = wsReport.GetBatchHistory(sUserID, sPasswd, sSiteID, sStartDate, sEndDate)
+                            oRetNode = wsReport.GetBatchHistory(sUserID, sPasswd, sSiteID, sStartDate, sEndDate)
                         Case "tabReport_GetClosedBatchTransactions"
                             sUserID = txt_Report_GetClosedBatchTrans_UserID.Text
                             sPasswd = txt_Report_GetClosedBatchTrans_Pwd.Text
                             sSiteID = CShort(txt_Report_GetClosedBatchTrans_SiteID.Text)
                             sBatchID = CShort(txt_Report_GetClosedBatchTrans_BatchID.Text)
 
-                            xmlns = wsReport.GetClosedBatchTransactions(sUserID, sPasswd, sSiteID, sBatchID)
+                            oRetNode = wsReport.GetClosedBatchTransactions(sUserID, sPasswd, sSiteID, sBatchID)
                         Case "tabReport_GetOpenAuths"
                             sUserID = txt_Report_GetOpenAuths_UserID.Text
                             sPasswd = txt_Report_GetOpenAuths_Pwd.Text
@@ -109,19 +109,19 @@ Partial Public Class frmMain
                             ' CDate parses with the current culture, so the same text can yield
                             ' different dates on differently configured machines. Empty text
                             ' raises InvalidCastException.
-                            xmlns = wsReport.GetOpenAuths(sUserID, sPasswd, sSiteID, CDate(sStartDate), CDate(sEndDate))
+                            oRetNode = wsReport.GetOpenAuths(sUserID, sPasswd, sSiteID, CDate(sStartDate), CDate(sEndDate))
                         Case "tabReport_GetOpenBatch"
                             sUserID = txt_Report_GetOpenBatch_UserID.Text
                             sPasswd = txt_Report_GetOpenBatch_Pwd.Text
                             sSiteID = CShort(txt_Report_GetOpenBatch_SiteID.Text)
 
-                            xmlns = wsReport.GetOpenBatch(sUserID, sPasswd, sSiteID)
+                            oRetNode = wsReport.GetOpenBatch(sUserID, sPasswd, sSiteID)
                         Case "tabReport_GetTransactionDetails"
                             sUserID = txt_Report_GetTransDetails_UserID.Text
                             sPasswd = txt_Report_GetTransDetails_Pwd.Text
                             GatewayID = CShort(txt_Report_GetTransDetails_GatewayID.Text)
 
-                            xmlns = wsReport.GetTransactionDetails(sUserID, sPasswd, GatewayID)
+                            oRetNode = wsReport.GetTransactionDetails(sUserID, sPasswd, GatewayID)
                         Case "tabReport_SearchTransactions"
                             sUserID = txt_Report_SearchTrans_UserID.Text
                             sPasswd = txt_Report_SearchTrans_Pwd.Text
@@ -129,7 +129,7 @@ Partial Public Class frmMain
                             bReportRecordCountOnly = chk_Report_SearchTrans_RecCountOnly.Checked
                             sSearchXML = txt_Report_SearchTrans_SearchXML.Text
 
-                            xmlns = wsReport.SearchTransactions(sUserID, sPasswd, bReportRecordCountOnly, sMaxRecCnt, sSearchXML)
+                            oRetNode = wsReport.SearchTransactions(sUserID, sPasswd, bReportRecordCountOnly, sMaxRecCnt, sSearchXML)
                     End Select
                 Case "tabImages"
                     Select Case tab_Image.SelectedTab.Name
@@ -139,36 +139,36 @@ Partial Public Class frmMain
                             DefaultFileName = txt_Images_DLImage_DefFileName.Text
                             GatewayID = CShort(txt_Images_DLImage_GatewayID.Text)
 
-                            xmlns = wsImages.DownloadImage(sUserID, sPasswd, GatewayID, DefaultFileName)
+                            oRetNode = wsImages.DownloadImage(sUserID, sPasswd, GatewayID, DefaultFileName)
                         Case "tabImages_DownloadSignature"
                             sUserID = txt_Images_DLSig_UserID.Text
                             sPasswd = txt_Images_DLSig_Pwd.Text
                             ' CType to Int16 converts the same way as CShort, with the same
                             ' exceptions.
                             GatewayID = CType(txt_Images_DLSig_GatewayID.Text, Int16)
-                            xmlns = wsImages.DownloadSignature(sUserID, sPasswd, GatewayID)
+                            oRetNode = wsImages.DownloadSignature(sUserID, sPasswd, GatewayID)
                         Case "tabImages_UploadImage"
                         Case "tabImages_UploadSignature"
                             sUserID = txt_Images_ULSig_UserID.Text
                             sPasswd = txt_Images_ULSig_Pwd.Text
                             GatewayID = CShort(txt_Images_ULSig_GatewayID.Text)
                             Dim sSigData As String = txt_Images_ULSig_SigData.Text
-                            xmlns = wsImages.UploadSignature(sUserID, sPasswd, GatewayID, sSigData)
+                            oRetNode = wsImages.UploadSignature(sUserID, sPasswd, GatewayID, sSigData)
                     End Select
                 Case Else
-                    xmlns = Nothing
+                    oRetNode = Nothing
             End Select
 
             ' Without a reply node there is nothing to parse. The Finally block still runs on this
             ' exit.
-            If IsNothing(xmlns) Then
+            If IsNothing(oRetNode) Then
                 Me.Cursor = Cursors.Default
                 Exit Function
             End If
 
             ' ReadXml infers tables from the reply: the reply element becomes a "reply" table, and
             ' repeated child elements become further tables.
-            Dim objStringReader As StringReader = New StringReader(xmlns.OuterXml)
+            Dim objStringReader As StringReader = New StringReader(oRetNode.OuterXml)
             Dim ds As DataSet = New DataSet
             ds.ReadXml(objStringReader)
 
@@ -176,7 +176,7 @@ Partial Public Class frmMain
             ' than the exact bytes received.
             txtXMLResults.Text = ds.GetXml
             ' Requires a "reply" table with at least one row and all four columns. If any is
-            ' missing, the exception lands in the general Catch with xmlns set, so the reply's own
+            ' missing, the exception lands in the general Catch with oRetNode set, so the reply's own
             ' text is shown as the error.
             txt_Response_Response.Text = ds.Tables("reply").Rows(0).Item("response").ToString
             txt_Response_Code.Text = ds.Tables("reply").Rows(0).Item("responsecode").ToString
@@ -211,12 +211,12 @@ Partial Public Class frmMain
             ' The message depends on how far the call got: no node means the call or a conversion
             ' failed. An empty node means the service returned nothing readable. Otherwise the
             ' reply text itself is shown as the error.
-            If IsNothing(xmlns) Then
+            If IsNothing(oRetNode) Then
                 MsgBox("Error: Retrieving Data: " & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
-            ElseIf xmlns.InnerText = String.Empty Then
+            ElseIf oRetNode.InnerText = String.Empty Then
                 MsgBox("Error: Cannot execute call." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
             Else         'if xml.innertext <> string.empty then
-                MsgBox("Error: " & xmlns.InnerText, MsgBoxStyle.Critical, "Error")
+                MsgBox("Error: " & oRetNode.InnerText, MsgBoxStyle.Critical, "Error")
             End If
             Exit Function
         Finally
