@@ -59,7 +59,7 @@ Public Class WindowTests
             w.Execute(f.tabTransact, f.tabTransact_PostXML)
 
             Assert.Equal({"Error", "1", "Invalid user name or password"}, {f.txt_Response_Response.Text, f.txt_Response_Code.Text, f.txt_Response_Desc.Text})
-            Assert.Equal(2, f.tabResultsView.SelectedIndex)
+            Assert.Same(f.tabView_Response, f.tabResultsView.SelectedTab)
         End Using
     End Sub
 
